@@ -19,6 +19,10 @@ Module Declarer
     Public Const COPYRIGHT As String = "2010" & "-" & "2020"
     Public Const EFN As String = "PDF to DOC"
     Public Const BS As Integer = 9
+    ''' <summary>
+    ''' The site of the help and licence pages; its real address is not known.
+    ''' </summary>
+    Public Const SITE_URL As String = "https://www.example.com/"
 
     ''' <summary>
     ''' Each language name is written in its own script, so this file must stay saved in a Unicode

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
-Public Class InputPwd
+Partial Public Class InputPwd
 
-    Private Sub Me_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Me_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
         If Declarer.startPath Like "*Debug" Then
         Else
             On Error Resume Next
@@ -9,7 +9,7 @@ Public Class InputPwd
         MyBase.Dispose()
     End Sub
 
-    Private Sub bOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bOK.Click
+    Private Sub bOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Only a startPath ending in "Debug" lets errors surface; otherwise they are skipped.
         If Declarer.startPath Like "*Debug" Then
         Else
@@ -59,7 +59,7 @@ Public Class InputPwd
         bCancel.Left = Me.ClientSize.Width - 9 - bCancel.Width
         bOK.Left = bCancel.Left - 9 - bOK.Width
     End Sub
-    Private Sub Me_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Me_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         If Declarer.startPath Like "*Debug" Then
         Else
             On Error Resume Next
