@@ -88,7 +88,7 @@ Partial Public Class Main
         Else
             On Error Resume Next
         End If
-        If e.KeyCode = Keys.Delete AndAlso tlv.Focused Then bRemove_Click(sender, e)
+        If e.KeyCode = Keys.Delete AndAlso tlv.Focused AndAlso Not _running Then bRemove_Click(sender, e)
     End Sub
 
     Private Sub Me_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
@@ -251,7 +251,7 @@ Partial Public Class Main
         Else
             On Error Resume Next
         End If
-        If bDo.Enabled Then
+        If Not _running Then
             tlv.SortColumn(e.Column)
             PlaceRowTools()
         End If
@@ -452,11 +452,14 @@ Partial Public Class Main
         End If
     End Sub
 
+    Private _running As Boolean
+
     ''' <summary>
     ''' Adding, removing, emptying, sorting and Convert are disabled while a run goes on, since
     ''' ConvertThread finds its row by position.
     ''' </summary>
     Private Sub SetRunning(ByVal running As Boolean)
+        _running = running
         For Each c As Object In New Object() {bOpen, bRemove, bEmpty, bDo, tsmiAdd, tsmiRemove, tsmiEmpty}
             c.Enabled = Not running
         Next
@@ -515,7 +518,7 @@ Partial Public Class Main
         Else
             On Error Resume Next
         End If
-        If bDo.Enabled OrElse _count > 0 Then Exit Sub
+        If Not _running OrElse _count > 0 Then Exit Sub
         SetRunning(False)
         PlaceRowTools()
         If cbPlaySound.Checked AndAlso _oneSuccess Then My.Computer.Audio.Play(tbSound.Text)
@@ -597,7 +600,7 @@ Partial Public Class Main
             Exit Sub
         End If
         Dim r As String = SelfService.CheckKey(key.Trim)
-        If r = "ok" Then SelfService.SetSetting("LicenseKey", key.Trim)
+        If r = "key_ok" Then SelfService.SetSetting("LicenseKey", key.Trim)
         MsgBox(SelfService.GetWord(r), MsgBoxStyle.Information, EFN)
     End Sub
 #End Region
@@ -617,17 +620,22 @@ Partial Public Class Main
             p2w.ConvertToWord(li(0), li(1), li(2), li(3), li(4))
 
             ' On success, column 4 shows the output file name and its Tag keeps the full path. On
-            ' failure that Tag is Nothing.
-            lvi.SubItems(4).Text = IO.Path.GetFileName(li(1))
-            lvi.SubItems(3).Tag = ""
-            lvi.SubItems(4).Tag = li(1)
-            lvi.SubItems(4).ForeColor = Color.Blue
+            ' failure that Tag is Nothing. The row is changed on the UI thread, as Mono's list
+            ' crashes when two threads redraw it at once.
+            Invoke(Sub()
+                lvi.SubItems(4).Text = IO.Path.GetFileName(li(1))
+                lvi.SubItems(3).Tag = ""
+                lvi.SubItems(4).Tag = li(1)
+                lvi.SubItems(4).ForeColor = Color.Blue
+            End Sub)
             _oneSuccess = True
         Catch ex As Exception
-            lvi.SubItems(4).Text = SelfService.GetWord("error")
-            lvi.SubItems(3).Tag = "error"
-            lvi.SubItems(4).ForeColor = Color.Red
-            lvi.SubItems(4).Tag = Nothing
+            Invoke(Sub()
+                lvi.SubItems(4).Text = SelfService.GetWord("error")
+                lvi.SubItems(3).Tag = "error"
+                lvi.SubItems(4).ForeColor = Color.Red
+                lvi.SubItems(4).Tag = Nothing
+            End Sub)
         End Try
 
         ' This runs after both success and failure, so each call lowers _count by exactly one.

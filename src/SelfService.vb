@@ -83,7 +83,7 @@ Module SelfService
 #End Region
 
     ''' <summary>
-    ''' Asks the licence server of Settings.xml about key. Returns "ok" when it accepts the key,
+    ''' Asks the licence server of Settings.xml about key. Returns "key_ok" when it accepts the key,
     ''' after setting verifiedKey and the licence fields from its answer; "invalid_key" when it
     ''' refuses it; "server_error" when it can't be reached.
     ''' </summary>
@@ -104,7 +104,7 @@ Module SelfService
         licUser = r.GetAttribute("user")
         licCompany = r.GetAttribute("company")
         licExpire = r.GetAttribute("expire")
-        Return "ok"
+        Return "key_ok"
     End Function
 
 End Module

@@ -15,6 +15,7 @@ int OpenPDF(const char *fileName, const char *password)
             qpdf_data q = qpdf_init();
             qpdf_silence_errors(q);
             if (qpdf_read(q, fileName, password) & QPDF_ERRORS) {
+                qpdf_get_error(q);
                 qpdf_cleanup(&q);
                 return 0;
             }
