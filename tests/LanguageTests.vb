@@ -14,7 +14,7 @@ Public Class LanguageTests
         Assert.AreEqual({"Entfernen", "Dateiname", "PDF-Dateien hinzufügen...", "Bereit", "Alle"},
                         {Main.bRemove.Text, Main.chFN.Text, Main.tsmiAdd.Text, Main.tlv.Items(0).SubItems(4).Text, Main.tlv.Items(0).SubItems(3).Text})
         Assert.AreEqual("Weitere Einstellungen", Main.gbOther.Text)
-        Assert.AreEqual("Abspielen", Main.llPlay.Text, "inside a group box")
+        Assert.AreEqual("Hören", Main.llPlay.Text, "inside a group box")
         ChooseLanguage("English")
         Assert.AreEqual({"Remove", "File Name", "Add PDF Files...", "Ready"},
                         {Main.bRemove.Text, Main.chFN.Text, Main.tsmiAdd.Text, Main.tlv.Items(0).SubItems(4).Text})
