@@ -66,7 +66,6 @@ Partial Public Class Main
         tbSound.Text = SelfService.GetSetting("Sound")
         If SelfService.GetSetting("LicenseKey") <> "" Then SelfService.CheckKey(SelfService.GetSetting("LicenseKey"))
         LoadLangText(If(SelfService.GetSetting("Language") = "", EN, SelfService.GetSetting("Language")))
-        rbCustomize_CheckedChanged(sender, e)
     End Sub
 
     Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
@@ -595,12 +594,13 @@ Partial Public Class Main
         Else
             On Error Resume Next
         End If
-        If key.Trim = "" Then
+        key = key.Trim
+        If key = "" Then
             MsgBox(SelfService.GetWord("empty_key"), MsgBoxStyle.Information, EFN)
             Exit Sub
         End If
-        Dim r As String = SelfService.CheckKey(key.Trim)
-        If r = "key_ok" Then SelfService.SetSetting("LicenseKey", key.Trim)
+        Dim r As String = SelfService.CheckKey(key)
+        If r = "key_ok" Then SelfService.SetSetting("LicenseKey", key)
         MsgBox(SelfService.GetWord(r), MsgBoxStyle.Information, EFN)
     End Sub
 #End Region
