@@ -17,8 +17,8 @@ Module Declarer
     ''' </summary>
     Public Const BUILD_VER As String = "059"
     Public Const COPYRIGHT As String = "2010" & "-" & "2020"
-    Public Const EFN As String = "PDF to DOC"
-    Public Const BS As Integer = 9
+    Public Const APP_NAME As String = "PDF to DOC"
+    Public Const BORDER_SPACE As Integer = 9
     ''' <summary>
     ''' The site of the help and licence pages; its real address is not known.
     ''' </summary>

@@ -30,7 +30,7 @@ Partial Public Class InputPwd
             item.SubItems(4).ForeColor = item.SubItems(3).ForeColor
             Me.Close()
         Else
-            MsgBox(SelfService.GetWord("incorrect_pass") & vbCrLf & SelfService.GetWord("caps"), MsgBoxStyle.Information, EFN)
+            MsgBox(SelfService.GetWord("incorrect_pass") & vbCrLf & SelfService.GetWord("caps"), MsgBoxStyle.Information, APP_NAME)
             tb.Text = ""
         End If
     End Sub
@@ -54,10 +54,10 @@ Partial Public Class InputPwd
         Next
         ' Runs after translation because the auto-sized label's new width drives the layout, e.g.
         ' left 9 + width 230 + 9 gives client width 248, Cancel at 164, OK at 80.
-        Me.ClientSize = New System.Drawing.Size(l.Left + l.Width + BS, Me.ClientSize.Height)
+        Me.ClientSize = New System.Drawing.Size(l.Left + l.Width + BORDER_SPACE, Me.ClientSize.Height)
         tb.Width = l.Width
-        bCancel.Left = Me.ClientSize.Width - BS - bCancel.Width
-        bOK.Left = bCancel.Left - BS - bOK.Width
+        bCancel.Left = Me.ClientSize.Width - BORDER_SPACE - bCancel.Width
+        bOK.Left = bCancel.Left - BORDER_SPACE - bOK.Width
     End Sub
     Private Sub Me_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         If Declarer.startPath Like "*Debug" Then

@@ -108,13 +108,13 @@ Partial Public Class Main
         Else
             On Error Resume Next
         End If
-        bHelp.Left = Me.ClientSize.Width - BS - bHelp.Width
+        bHelp.Left = Me.ClientSize.Width - BORDER_SPACE - bHelp.Width
         bLicense.Left = bHelp.Left - bLicense.Width
         bLang.Left = bLicense.Left - bLang.Width
-        bDo.Location = New Point(Me.ClientSize.Width - BS - bDo.Width, Me.ClientSize.Height - BS - bDo.Height)
-        gbOther.Top = Me.ClientSize.Height - BS - gbOther.Height
+        bDo.Location = New Point(Me.ClientSize.Width - BORDER_SPACE - bDo.Width, Me.ClientSize.Height - BORDER_SPACE - bDo.Height)
+        gbOther.Top = Me.ClientSize.Height - BORDER_SPACE - gbOther.Height
         gbOut.Top = gbOther.Top - gbOut.Height
-        tlv.Size = New Size(Me.ClientSize.Width - tlv.Left - BS, gbOut.Top - tlv.Top)
+        tlv.Size = New Size(Me.ClientSize.Width - tlv.Left - BORDER_SPACE, gbOut.Top - tlv.Top)
         PlaceRowTools()
     End Sub
 
@@ -130,7 +130,7 @@ Partial Public Class Main
                 If item.AccessibleDescription <> "" Then item.Text = SelfService.GetWord(item.AccessibleDescription)
             Next
         Next
-        tsmiHAbout.Text = SelfService.GetWord("about") & " " & EFN
+        tsmiHAbout.Text = SelfService.GetWord("about") & " " & APP_NAME
         For Each ch As ColumnHeader In tlv.Columns
             ch.Text = SelfService.GetWord(ch.Tag)
         Next
@@ -474,17 +474,17 @@ Partial Public Class Main
             On Error Resume Next
         End If
         If tlv.Items.Count = 0 Then
-            MsgBox(SelfService.GetWord("list_empty"), MsgBoxStyle.Information, EFN)
+            MsgBox(SelfService.GetWord("list_empty"), MsgBoxStyle.Information, APP_NAME)
             Exit Sub
         End If
         If rbCustomize.Checked AndAlso Not IO.Directory.Exists(tbPath.Text) Then
-            MsgBox(SelfService.GetWord("no_folder"), MsgBoxStyle.Information, EFN)
+            MsgBox(SelfService.GetWord("no_folder"), MsgBoxStyle.Information, APP_NAME)
             Exit Sub
         End If
         _convertAgain = MsgBoxResult.No
         For Each item As ListViewItem In tlv.Items
             If item.SubItems(3).Tag = "" Then
-                _convertAgain = MsgBox(SelfService.GetWord("convert_again"), MsgBoxStyle.Question Or MsgBoxStyle.YesNo, EFN)
+                _convertAgain = MsgBox(SelfService.GetWord("convert_again"), MsgBoxStyle.Question Or MsgBoxStyle.YesNo, APP_NAME)
                 Exit For
             End If
         Next
@@ -521,7 +521,7 @@ Partial Public Class Main
         SetRunning(False)
         PlaceRowTools()
         If cbPlaySound.Checked AndAlso _oneSuccess Then My.Computer.Audio.Play(tbSound.Text)
-        MsgBox(SelfService.GetWord(If(_oneSuccess, "finished", "none_converted")), MsgBoxStyle.Information, EFN)
+        MsgBox(SelfService.GetWord(If(_oneSuccess, "finished", "none_converted")), MsgBoxStyle.Information, APP_NAME)
     End Sub
 #End Region
 
@@ -557,7 +557,7 @@ Partial Public Class Main
     ''' The version, and the licence when verifiedKey holds, else that the copy is unregistered.
     ''' </summary>
     Friend Function AboutText() As String
-        Dim s As String = EFN & " " & MAIN_VER & " (" & BUILD_VER & ")" & vbCrLf & "Copyright " & COPYRIGHT & vbCrLf & vbCrLf
+        Dim s As String = APP_NAME & " " & MAIN_VER & " (" & BUILD_VER & ")" & vbCrLf & "Copyright " & COPYRIGHT & vbCrLf & vbCrLf
         If Not verifiedKey Then Return s & SelfService.GetWord("unregistered")
         Return s & SelfService.GetWord("reg_user") & ": " & licUser & vbCrLf &
             SelfService.GetWord("reg_company") & ": " & licCompany & vbCrLf &
@@ -580,7 +580,7 @@ Partial Public Class Main
             On Error Resume Next
         End If
         If e.ClickedItem Is tsmiLInput Then
-            EnterKey(InputBox(SelfService.GetWord("input_key"), EFN))
+            EnterKey(InputBox(SelfService.GetWord("input_key"), APP_NAME))
         Else
             OpenPage(e.ClickedItem.AccessibleDescription)
         End If
@@ -596,12 +596,12 @@ Partial Public Class Main
         End If
         key = key.Trim
         If key = "" Then
-            MsgBox(SelfService.GetWord("empty_key"), MsgBoxStyle.Information, EFN)
+            MsgBox(SelfService.GetWord("empty_key"), MsgBoxStyle.Information, APP_NAME)
             Exit Sub
         End If
         Dim r As String = SelfService.CheckKey(key)
         If r = "key_ok" Then SelfService.SetSetting("LicenseKey", key)
-        MsgBox(SelfService.GetWord(r), MsgBoxStyle.Information, EFN)
+        MsgBox(SelfService.GetWord(r), MsgBoxStyle.Information, APP_NAME)
     End Sub
 #End Region
 
