@@ -57,8 +57,8 @@ Module Declarer
     Public licExpire As String = String.Empty
 
     'XmlDOC for "Settings"
-    Public xd As New System.Xml.XmlDocument
-    Public xeL As System.Xml.XmlElement
+    Public settingsDoc As New System.Xml.XmlDocument
+    Public settingsRoot As System.Xml.XmlElement
     '------------------------------------------------------------------------------------
 
     ' New Function

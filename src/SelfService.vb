@@ -61,24 +61,24 @@ Module SelfService
     Public Sub LoadSettings()
         Dim f As String = IO.Path.Combine(startPath, "Settings.xml")
         If IO.File.Exists(f) Then
-            xd.Load(f)
+            settingsDoc.Load(f)
         Else
-            xd.LoadXml("<Settings/>")
+            settingsDoc.LoadXml("<Settings/>")
         End If
-        xeL = xd.DocumentElement
+        settingsRoot = settingsDoc.DocumentElement
     End Sub
 
     Public Function GetSetting(ByVal name As String) As String
-        Return If(xeL(name) Is Nothing, "", xeL(name).InnerText)
+        Return If(settingsRoot(name) Is Nothing, "", settingsRoot(name).InnerText)
     End Function
 
     Public Sub SetSetting(ByVal name As String, ByVal value As String)
-        If xeL(name) Is Nothing Then xeL.AppendChild(xd.CreateElement(name))
-        xeL(name).InnerText = value
+        If settingsRoot(name) Is Nothing Then settingsRoot.AppendChild(settingsDoc.CreateElement(name))
+        settingsRoot(name).InnerText = value
     End Sub
 
     Public Sub SaveSettings()
-        xd.Save(IO.Path.Combine(startPath, "Settings.xml"))
+        settingsDoc.Save(IO.Path.Combine(startPath, "Settings.xml"))
     End Sub
 #End Region
 
